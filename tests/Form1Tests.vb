@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports Xunit
-
 ' WinForms tests must not run in parallel: the test host crashes when they do.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
