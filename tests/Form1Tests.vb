@@ -2,26 +2,26 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The program's jobs, through Form1 and the program's own start. Each test works in a fresh
-''' working directory, since under Mono c:\temptvc.txt and c:\temptvc2.txt are relative names.
+''' The program's jobs, through Form1 and the program's own start. Each test begins and ends
+''' with no saved inputs in the user's temp folder.
 ''' </summary>
 Public Class Form1Tests
     Implements IDisposable
 
     Private Const NumericMessage As String = "The VAT calculator: Only numeric values are accepted"
-    Private ReadOnly oldDirectory As String = Environment.CurrentDirectory
-    Private ReadOnly workDirectory As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private Shared ReadOnly PriceFile As String = Path.Combine(Path.GetTempPath(), "temptvc.txt")
+    Private Shared ReadOnly VatFile As String = Path.Combine(Path.GetTempPath(), "temptvc2.txt")
     Private form As Form1
 
     Public Sub New()
-        Directory.CreateDirectory(workDirectory)
-        Environment.CurrentDirectory = workDirectory
+        File.Delete(PriceFile)
+        File.Delete(VatFile)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If form IsNot Nothing Then form.Dispose()
-        Environment.CurrentDirectory = oldDirectory
-        Directory.Delete(workDirectory, True)
+        File.Delete(PriceFile)
+        File.Delete(VatFile)
     End Sub
 
     ''' <summary>Runs the action; a modal message box that it shows is read and closed by a timer
@@ -64,7 +64,7 @@ Public Class Form1Tests
     End Sub
 
     Private Shared Function Saved() As String()
-        Return {File.ReadAllText("c:\temptvc.txt"), File.ReadAllText("c:\temptvc2.txt")}
+        Return {File.ReadAllText(PriceFile), File.ReadAllText(VatFile)}
     End Function
 
     <Fact>
@@ -103,7 +103,7 @@ Public Class Form1Tests
         Field("vatComboBox").Text = vat
         Assert.Equal(NumericMessage, Click("Button1"))
         AssertFields(price, vat, "", "")
-        Assert.False(File.Exists("c:\temptvc.txt") OrElse File.Exists("c:\temptvc2.txt"))
+        Assert.False(File.Exists(PriceFile) OrElse File.Exists(VatFile))
     End Sub
 
     <Fact>
@@ -119,8 +119,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartRestoresTheLastLineOfBothFilesAndComputes()
-        File.WriteAllText("c:\temptvc.txt", "150" & vbCrLf & "200")
-        File.WriteAllText("c:\temptvc2.txt", "20")
+        File.WriteAllText(PriceFile, "150" & vbCrLf & "200")
+        File.WriteAllText(VatFile, "20")
         Assert.Null(Open())
         AssertFields("200", "20", "40", "240")
         Assert.Equal({"200", "20"}, Saved())
@@ -128,15 +128,15 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartRestoresNothingWithOnlyOneFile()
-        File.WriteAllText("c:\temptvc.txt", "200")
+        File.WriteAllText(PriceFile, "200")
         Assert.Null(Open())
         AssertFields("", "", "", "")
     End Sub
 
     <Fact>
     Public Sub StartShowsTheMessageForNonNumericSavedText()
-        File.WriteAllText("c:\temptvc.txt", "abc")
-        File.WriteAllText("c:\temptvc2.txt", "20")
+        File.WriteAllText(PriceFile, "abc")
+        File.WriteAllText(VatFile, "20")
         Assert.Equal(NumericMessage, Open())
         AssertFields("abc", "20", "", "")
     End Sub
