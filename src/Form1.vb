@@ -1,12 +1,15 @@
 Public Class Form1
 
+    Private ReadOnly temptvcfile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc.txt")
+    Private ReadOnly temptvcfile2 As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc2.txt")
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Label6.Text = Label6.Text & Now.Year.ToString
         Dim temptvcfileexists, temptvcfileexists2 As Boolean
 
-        temptvcfileexists = System.IO.File.Exists(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc.txt"))
-        temptvcfileexists2 = System.IO.File.Exists(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc2.txt"))
+        temptvcfileexists = System.IO.File.Exists(temptvcfile)
+        temptvcfileexists2 = System.IO.File.Exists(temptvcfile2)
         ' Both files must exist. With only one, nothing is restored.
         If temptvcfileexists = True And temptvcfileexists2 = True Then
             Dim strline As String = ""
@@ -14,7 +17,7 @@ Public Class Form1
             Dim strline3 As String = ""
             Dim strline4 As String = ""
 
-            Dim myinputfile As New System.IO.StreamReader(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc.txt"))
+            Dim myinputfile As New System.IO.StreamReader(temptvcfile)
             ' Only the last line is kept. An empty file leaves the price blank, which then fails
             ' the numeric check below.
             While (myinputfile.Peek <> -1)
@@ -23,7 +26,7 @@ Public Class Form1
             priceTextBox.Text = strline
             myinputfile.Close()
 
-            Dim myinputfile2 As New System.IO.StreamReader(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc2.txt"))
+            Dim myinputfile2 As New System.IO.StreamReader(temptvcfile2)
             While (myinputfile2.Peek <> -1)
                 strline3 = myinputfile2.ReadLine
             End While
@@ -39,8 +42,8 @@ Public Class Form1
                 ' The price text is added as a number here, not joined as text, because the left
                 ' operand is numeric.
                 totalamuntTextBox.Text = CSng((priceTextBox.Text * vatComboBox.Text / 100) + priceTextBox.Text)
-                My.Computer.FileSystem.WriteAllText(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc.txt"), priceTextBox.Text, False)
-                My.Computer.FileSystem.WriteAllText(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc2.txt"), vatComboBox.Text, False)
+                My.Computer.FileSystem.WriteAllText(temptvcfile, priceTextBox.Text, False)
+                My.Computer.FileSystem.WriteAllText(temptvcfile2, vatComboBox.Text, False)
             Else
                 MsgBox("Only numeric values are accepted", MsgBoxStyle.Exclamation, "The VAT calculator")
 
@@ -58,8 +61,8 @@ Public Class Form1
             vatresultTextBox.Text = CSng(priceTextBox.Text * vatComboBox.Text / 100)
             totalamuntTextBox.Text = CSng((priceTextBox.Text * vatComboBox.Text / 100) + priceTextBox.Text)
             ' Inputs are saved only after they pass the numeric check.
-            My.Computer.FileSystem.WriteAllText(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc.txt"), priceTextBox.Text, False)
-            My.Computer.FileSystem.WriteAllText(System.IO.Path.Combine(System.IO.Path.GetTempPath, "temptvc2.txt"), vatComboBox.Text, False)
+            My.Computer.FileSystem.WriteAllText(temptvcfile, priceTextBox.Text, False)
+            My.Computer.FileSystem.WriteAllText(temptvcfile2, vatComboBox.Text, False)
         Else
             MsgBox("Only numeric values are accepted", MsgBoxStyle.Exclamation, "The VAT calculator")
 
