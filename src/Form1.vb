@@ -14,8 +14,6 @@ Public Class Form1
         If temptvcfileexists = True And temptvcfileexists2 = True Then
             Dim strline As String = ""
             Dim strline2 As String = ""
-            Dim strline3 As String = ""
-            Dim strline4 As String = ""
 
             Dim myinputfile As New System.IO.StreamReader(temptvcfile)
             ' Only the last line is kept. An empty file leaves the price blank, which then fails
@@ -28,9 +26,9 @@ Public Class Form1
 
             Dim myinputfile2 As New System.IO.StreamReader(temptvcfile2)
             While (myinputfile2.Peek <> -1)
-                strline3 = myinputfile2.ReadLine
+                strline2 = myinputfile2.ReadLine
             End While
-            vatComboBox.Text = strline3
+            vatComboBox.Text = strline2
 
             myinputfile2.Close()
 
